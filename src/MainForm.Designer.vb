@@ -518,6 +518,7 @@ Partial Class MainForm
         '
         'NotifyIcon1
         '
+        Me.NotifyIcon1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.NotifyIcon1.Icon = CType(resources.GetObject("NotifyIcon1.Icon"), System.Drawing.Icon)
         Me.NotifyIcon1.Text = "Csv Editor DB+"
         Me.NotifyIcon1.Visible = True

@@ -56,7 +56,6 @@ Partial Class SplashScreen1
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "SplashScreen1"
-        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "バージョン情報"
         Me.ResumeLayout(False)

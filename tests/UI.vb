@@ -25,17 +25,18 @@ Public Module UI
         Run(Sub()
                 Dim Failure As Exception = Nothing
                 Dim Start As New Timer With {.Interval = 50}
+                Dim Main As MainForm = Forms.MainForm
                 AddHandler Start.Tick, Sub()
                                            Start.Stop()
                                            Try
-                                               Body(Forms.MainForm)
+                                               Body(Main)
                                            Catch ex As Exception
                                                Failure = ex
                                            End Try
-                                           Forms.MainForm.Close()
+                                           Main.Close()
                                        End Sub
                 ' The body starts once the window is shown, after MainForm_Load.
-                AddHandler Forms.MainForm.Shown, Sub() Start.Start()
+                AddHandler Main.Shown, Sub() Start.Start()
                 CSVEditor_MIRORIO.My.MyProject.Application.Run(Args)
                 If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
             End Sub)
@@ -57,6 +58,10 @@ Public Module UI
                                               Failure = ex
                                           End Try
                                           Answerer.Stop()
+                                          ' Forms left behind on this thread would hold the test host at exit.
+                                          For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                              F.Dispose()
+                                          Next
                                       End Sub)
         T.SetApartmentState(Threading.ApartmentState.STA)
         T.Start()
@@ -78,13 +83,25 @@ Public Module UI
                 Chosen.PerformClick()
             Else
                 Shown.Add(F.Name)
+                ' Run after this tick, so that the message boxes the answer opens are answered too.
+                Dim Form As Form = F
                 If Dialogs.ContainsKey(F.Name) Then
-                    Dialogs(F.Name)(F)
+                    F.BeginInvoke(New Action(Sub() Dialogs(Form.Name)(Form)))
                 Else
-                    F.Close()
+                    F.BeginInvoke(New Action(AddressOf Form.Close))
                 End If
             End If
         Next
+    End Sub
+
+    ''' <summary>Lets the UI thread run until the condition holds, for at most ten seconds.</summary>
+    Public Sub WaitFor(ByVal Condition As Func(Of Boolean))
+        Dim Limit As Date = Now.AddSeconds(10)
+        Do Until Condition()
+            If Now > Limit Then Throw New TimeoutException("Waited in vain.")
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
     End Sub
 
     ''' <summary>Writes a file of test data and returns its path.</summary>
