@@ -13,7 +13,7 @@ Public Class MainForm
     Public CRLF_CODE As String = vbCrLf '暫定
     Public NewColNumber As Integer = 1
     Public DefCellStyle As New DataGridViewCellStyle()
-    Public EncType As Encoding
+    Public EncType As Encoding = Encoding.GetEncoding("shift-jis") '初期値SJIS
     ''' <summary>
     ''' When True, SaveCSV wraps every field in double quotes.
     ''' </summary>
@@ -830,7 +830,7 @@ Public Class MainForm
                 ' 数値判定
                 If Not IsNumeric(DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value) Then
                     '文字列であればスペースを追加
-                    Phase1(ck_Row) = Strings.Left(Space(CInt(maxLine(ck_Col))) & DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value, CInt(maxLine(ck_Col))) & Phase1(ck_Row)
+                    Phase1(ck_Row) = Strings.Left(DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value & Space(CInt(maxLine(ck_Col))), CInt(maxLine(ck_Col))) & Phase1(ck_Row)
                 Else
                     '数値であればスペース右詰
                     Phase1(ck_Row) = Strings.Right(Space(CInt(maxLine(ck_Col))) & DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value, CInt(maxLine(ck_Col))) & Phase1(ck_Row)
@@ -1232,7 +1232,8 @@ Public Class MainForm
             '下まで行ったら選択行の前まで
 
             For ck2 = 0 To SelRow
-                For ck1 = 0 To SelCol
+                ' Rows above the starting row are searched whole; the starting row up to SelCol.
+                For ck1 = 0 To If(ck2 < SelRow, DataGridView1.ColumnCount - 2, SelCol)
                     If InStr(DataGridView1.Rows(ck2).Cells(ck1).Value, wFindSTR) Then
                         DataGridView1.FirstDisplayedCell = DataGridView1.Rows(ck2).Cells(ck1)
                         DataGridView1.ClearSelection()
@@ -1474,6 +1475,7 @@ RTN:
                 DataGridView1.EnableHeadersVisualStyles = False
                 DataGridView1.Columns(Frozen_Col).Frozen = Frozen_FLG
                 For ck As Integer = 0 To Frozen_Col
+                    DataGridView1.Columns(ck).Frozen = Frozen_FLG
                     DataGridView1.Columns(ck).HeaderCell.Style.BackColor = Color.Red
                 Next
             End If
@@ -1483,18 +1485,21 @@ RTN:
                 DataGridView1.EnableHeadersVisualStyles = False
                 DataGridView1.Rows(Frozen_Row).Frozen = Frozen_FLG
                 For ck As Integer = 0 To Frozen_Row
+                    DataGridView1.Rows(ck).Frozen = Frozen_FLG
                     DataGridView1.Rows(ck).HeaderCell.Style.BackColor = Color.Red
                 Next
             End If
         Else
             Frozen_FLG = False
-            ' Clearing Frozen on the first column and first row also unfreezes those after them.
+            ' Each frozen column and row is cleared: Mono's grid does not pass Frozen on to the others.
             DataGridView1.Columns(0).Frozen = Frozen_FLG
             DataGridView1.Rows(0).Frozen = Frozen_FLG
             For ck As Integer = 0 To Frozen_Col
+                DataGridView1.Columns(ck).Frozen = Frozen_FLG
                 DataGridView1.Columns(ck).HeaderCell.Style.BackColor = Default_Header_BackColor
             Next
             For ck As Integer = 0 To Frozen_Row
+                DataGridView1.Rows(ck).Frozen = Frozen_FLG
                 DataGridView1.Rows(ck).HeaderCell.Style.BackColor = Default_Header_BackColor
             Next
             Frozen_Col = 0

@@ -21,7 +21,7 @@ Public Module UI
     End Function
 
     ''' <summary>Runs the program with these arguments, then body on its main window, then closes it.</summary>
-    Public Sub RunProgram(ByVal Args As String(), ByVal Body As Action(Of MainForm))
+    Public Sub RunProgram(ByVal Args As String(), ByVal Body As Action(Of MainForm), Optional ByVal Before As Action(Of MainForm) = Nothing)
         Run(Sub()
                 Dim Failure As Exception = Nothing
                 Dim Start As New Timer With {.Interval = 50}
@@ -37,6 +37,7 @@ Public Module UI
                                        End Sub
                 ' The body starts once the window is shown, after MainForm_Load.
                 AddHandler Main.Shown, Sub() Start.Start()
+                If Before IsNot Nothing Then Before(Main)
                 CSVEditor_MIRORIO.My.MyProject.Application.Run(Args)
                 If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
             End Sub)
@@ -78,20 +79,60 @@ Public Module UI
                 Messages.Add(CStr(F.GetType().GetField("msgbox_text", Flags).GetValue(F)))
                 Dim Buttons = CType(F.GetType().GetField("buttons", Flags).GetValue(F), Button()).Where(Function(B) B IsNot Nothing).ToList()
                 Dim Wanted = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
-                Dim Chosen = Buttons.FirstOrDefault(Function(B) B.DialogResult = Wanted)
+                Dim Chosen = Buttons.FirstOrDefault(Function(B) B.DialogResult = Wanted OrElse B.Text = Wanted.ToString)
                 If Chosen Is Nothing Then Chosen = Buttons.First()
                 Chosen.PerformClick()
             Else
-                Shown.Add(F.Name)
+                Shown.Add(If(F.Name <> "", F.Name, F.GetType().Name))
                 ' Run after this tick, so that the message boxes the answer opens are answered too.
                 Dim Form As Form = F
-                If Dialogs.ContainsKey(F.Name) Then
-                    F.BeginInvoke(New Action(Sub() Dialogs(Form.Name)(Form)))
+                If Dialogs.ContainsKey(Shown.Last) Then
+                    Dim Handler = Dialogs(Shown.Last)
+                    F.BeginInvoke(New Action(Sub() Handler(Form)))
                 Else
                     F.BeginInvoke(New Action(AddressOf Form.Close))
                 End If
             End If
         Next
+    End Sub
+
+    ''' <summary>Calls the private event handler Name of Target, as its event would.</summary>
+    Public Sub Raise(ByVal Target As Object, ByVal Name As String, ByVal E As EventArgs)
+        Target.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {Target, E})
+    End Sub
+
+    ''' <summary>Selects whole column Index as a click on its header does.</summary>
+    Public Sub SelectColumn(ByVal F As MainForm, ByVal Index As Integer)
+        F.DataGridView1.SelectionMode = DataGridViewSelectionMode.ColumnHeaderSelect
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(0).Cells(Index)
+        F.DataGridView1.ClearSelection()
+        F.DataGridView1.Columns(Index).Selected = True
+    End Sub
+
+    ''' <summary>Selects whole row Index as a click on its header does.</summary>
+    Public Sub SelectRow(ByVal F As MainForm, ByVal Index As Integer)
+        F.DataGridView1.SelectionMode = DataGridViewSelectionMode.RowHeaderSelect
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(Index).Cells(0)
+        F.DataGridView1.ClearSelection()
+        F.DataGridView1.Rows(Index).Selected = True
+    End Sub
+
+    ''' <summary>Makes one cell current, as a click on it does.</summary>
+    Public Sub SelectCell(ByVal F As MainForm, ByVal Row As Integer, ByVal Col As Integer)
+        F.DataGridView1.SelectionMode = DataGridViewSelectionMode.CellSelect
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(Row).Cells(Col)
+    End Sub
+
+    ''' <summary>The grid's data as text, a line a row and | between cells, EndDummyCol left out.</summary>
+    Public Function GridText(ByVal F As MainForm) As String
+        Dim G = F.DataGridView1
+        Return String.Join(vbLf, Enumerable.Range(0, G.RowCount - 1).Select(Function(R) String.Join("|", Enumerable.Range(0, G.ColumnCount - 1).Select(Function(C) CStr(G.Rows(R).Cells(C).Value)))))
+    End Function
+
+    ''' <summary>Types a full path into Mono's save file dialog and presses Save.</summary>
+    Public Sub SaveFileAs(ByVal D As Form, ByVal FilePath As String)
+        D.Controls.OfType(Of ComboBox)().First(Function(C) C.DropDownStyle <> ComboBoxStyle.DropDownList).Text = FilePath
+        D.Controls.OfType(Of Button)().First(Function(B) B.Text = "Save").PerformClick()
     End Sub
 
     ''' <summary>Lets the UI thread run until the condition holds, for at most ten seconds.</summary>
