@@ -74,6 +74,8 @@ Public Module UI
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not F.Visible OrElse Not F.Modal OrElse Handled.Contains(F) Then Continue For
             Handled.Add(F)
+            ' A dialog shown again may be the same form.
+            AddHandler F.VisibleChanged, Sub(Hidden, Args) Handled.Remove(CType(Hidden, Form))
             If F.GetType().Name = "MessageBoxForm" Then
                 Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
                 Messages.Add(CStr(F.GetType().GetField("msgbox_text", Flags).GetValue(F)))
@@ -133,6 +135,12 @@ Public Module UI
     Public Sub SaveFileAs(ByVal D As Form, ByVal FilePath As String)
         D.Controls.OfType(Of ComboBox)().First(Function(C) C.DropDownStyle <> ComboBoxStyle.DropDownList).Text = FilePath
         D.Controls.OfType(Of Button)().First(Function(B) B.Text = "Save").PerformClick()
+    End Sub
+
+    ''' <summary>Types a full path into Mono's open file dialog and presses Open.</summary>
+    Public Sub OpenFile(ByVal D As Form, ByVal FilePath As String)
+        D.Controls.OfType(Of ComboBox)().First(Function(C) C.DropDownStyle <> ComboBoxStyle.DropDownList).Text = FilePath
+        D.Controls.OfType(Of Button)().First(Function(B) B.Text = "Open").PerformClick()
     End Sub
 
     ''' <summary>Lets the UI thread run until the condition holds, for at most ten seconds.</summary>
