@@ -61,6 +61,7 @@ Public Class DbTests
         Dim Lists As String = "", Filtered As String = "", Count As String = ""
         Dim FilePath = Database()
         Dim Saved = Path.Combine(Path.GetTempPath(), "CSVEditorTests", "t.csv")
+        File.Delete(Saved)
         RunProgram({WriteFile("db.csv", "a" & vbCrLf & "1" & vbCrLf, SJIS())}, Sub(F)
                                                                                  Dialogs("DbAccess") = Sub(D)
                                                                                                            Connect(D, FilePath)
