@@ -193,6 +193,23 @@ Public Class MainForm
     End Sub
 
     ''' <summary>
+    ''' Mono raises the Cell mouse events for data cells only and keeps the current cell when a
+    ''' header is clicked, so clicks on the headers are passed on here, and SelColRow is told which
+    ''' header it was.
+    ''' </summary>
+    Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataGridView1.MouseDown
+        Dim Hit As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
+        If Hit.Type <> DataGridViewHitTestType.Cell And Hit.Type <> DataGridViewHitTestType.None Then DataGridView1_CellMouseDown(sender, New DataGridViewCellMouseEventArgs(Hit.ColumnIndex, Hit.RowIndex, e.X, e.Y, e))
+    End Sub
+
+    Private Sub DataGridView1_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataGridView1.MouseUp
+        Dim Hit As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
+        If Hit.Type = DataGridViewHitTestType.Cell Or Hit.Type = DataGridViewHitTestType.None Then Exit Sub
+        SelColRow(Hit.RowIndex, Hit.ColumnIndex)
+        DataGridView1_CellMouseUp(sender, New DataGridViewCellMouseEventArgs(Hit.ColumnIndex, Hit.RowIndex, e.X, e.Y, e))
+    End Sub
+
+    ''' <summary>
     ''' Only the first dropped file is opened. If loading fails, FilePath is cleared, so a later
     ''' Save asks for a file name instead of overwriting.
     ''' </summary>

@@ -103,20 +103,24 @@ Public Module UI
         Target.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {Target, E})
     End Sub
 
-    ''' <summary>Selects whole column Index as a click on its header does.</summary>
-    Public Sub SelectColumn(ByVal F As MainForm, ByVal Index As Integer)
-        F.DataGridView1.SelectionMode = DataGridViewSelectionMode.ColumnHeaderSelect
-        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(0).Cells(Index)
-        F.DataGridView1.ClearSelection()
-        F.DataGridView1.Columns(Index).Selected = True
+    ''' <summary>Presses and releases a mouse button on a header of the grid, as a user does.</summary>
+    Public Sub ClickHeader(ByVal F As MainForm, ByVal Row As Integer, ByVal Col As Integer, Optional ByVal Button As MouseButtons = MouseButtons.Left)
+        Dim G = F.DataGridView1
+        Dim Cell = G.GetCellDisplayRectangle(Col, Row, False)
+        Dim At As New MouseEventArgs(Button, 1, Cell.X + Cell.Width \ 2, Cell.Y + Cell.Height \ 2, 0)
+        For Each Name In {"OnMouseDown", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, {At})
+        Next
     End Sub
 
-    ''' <summary>Selects whole row Index as a click on its header does.</summary>
+    ''' <summary>Selects whole column Index by clicking its header.</summary>
+    Public Sub SelectColumn(ByVal F As MainForm, ByVal Index As Integer)
+        ClickHeader(F, -1, Index)
+    End Sub
+
+    ''' <summary>Selects whole row Index by clicking its header.</summary>
     Public Sub SelectRow(ByVal F As MainForm, ByVal Index As Integer)
-        F.DataGridView1.SelectionMode = DataGridViewSelectionMode.RowHeaderSelect
-        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(Index).Cells(0)
-        F.DataGridView1.ClearSelection()
-        F.DataGridView1.Rows(Index).Selected = True
+        ClickHeader(F, Index, -1)
     End Sub
 
     ''' <summary>Makes one cell current, as a click on it does.</summary>
