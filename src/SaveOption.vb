@@ -6,8 +6,9 @@ Public Class SaveOption
     ''' </summary>
     Private Sub SaveOption_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
-        ' Any encoding other than Shift-JIS shows as UTF-8.
-        If MainForm.EncType.WebName = System.Text.Encoding.GetEncoding("Shift-jis").WebName Then
+        ' Is compares references, so this matches only the same instance GetEncoding returns; any
+        ' other encoding shows as UTF-8.
+        If MainForm.EncType Is System.Text.Encoding.GetEncoding("Shift-jis") Then
             Me.Rdib_Enc_SJIS.Checked = True
         Else
             Me.Rdib_UTF8.Checked = True
