@@ -1323,6 +1323,7 @@ RTN:
             Dim Zoom_Per As Single
             Zoom_Per = Val(lbl_Zoom.Text) / 10
             Panel2.Font = New Drawing.Font(Me.Font.FontFamily, Zoom_Per)
+            Call ZoomGrid()
 
 
         End If
@@ -1335,6 +1336,19 @@ RTN:
         lbl_Zoom.Text = 100
         Zoom_Per = Val(lbl_Zoom.Text) / 10
         Panel2.Font = New Drawing.Font(Panel2.Font.FontFamily, Zoom_Per)
+        Call ZoomGrid()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's grid keeps the cell font and row heights it started with, so the zoomed font of
+    ''' Panel2 is handed on to the cells and the rows are made to fit it.
+    ''' </summary>
+    Private Sub ZoomGrid()
+        DataGridView1.DefaultCellStyle.Font = Panel2.Font
+        DataGridView1.RowTemplate.Height = Panel2.Font.Height + 9
+        For Each Row As DataGridViewRow In DataGridView1.Rows
+            Row.Height = DataGridView1.RowTemplate.Height
+        Next
     End Sub
 
     Private Sub btn_DB_Click(sender As System.Object, e As System.EventArgs) Handles btn_DB.Click

@@ -235,9 +235,11 @@ Public Class GridTests
                                    Raise(F, "DataGridView1_KeyDown", New KeyEventArgs(Keys.ControlKey Or Keys.Control))
                                    Raise(F, "DataGridView1_MouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 120))
                                    Assert.Equal("110", F.lbl_Zoom.Text)
-                                   Assert.Equal(11.0F, F.Panel2.Font.Size)
+                                   Assert.Equal(11.0F, F.DataGridView1.DefaultCellStyle.Font.Size)
+                                   Dim Height = F.DataGridView1.Rows(0).Height
                                    F.lbl_Zoom.PerformClick()
-                                   Assert.Equal(10.0F, F.Panel2.Font.Size)
+                                   Assert.Equal(10.0F, F.DataGridView1.DefaultCellStyle.Font.Size)
+                                   Assert.True(F.DataGridView1.Rows(0).Height < Height)
                                End Sub)
     End Sub
 

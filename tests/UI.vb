@@ -71,20 +71,20 @@ Public Module UI
     End Sub
 
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not F.Visible OrElse Not F.Modal OrElse Handled.Contains(F) Then Continue For
-            Handled.Add(F)
-            ' A dialog shown again may be the same form.
-            AddHandler F.VisibleChanged, Sub(Hidden, Args) Handled.Remove(CType(Hidden, Form))
             If F.GetType().Name = "MessageBoxForm" Then
-                Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                Messages.Add(CStr(F.GetType().GetField("msgbox_text", Flags).GetValue(F)))
+                ' Its buttons are made while it is being shown.
                 Dim Buttons = CType(F.GetType().GetField("buttons", Flags).GetValue(F), Button()).Where(Function(B) B IsNot Nothing).ToList()
+                If Buttons.Count = 0 Then Continue For
+                Mark(F)
+                Messages.Add(CStr(F.GetType().GetField("msgbox_text", Flags).GetValue(F)))
                 Dim Wanted = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
-                Dim Chosen = Buttons.FirstOrDefault(Function(B) B.DialogResult = Wanted OrElse B.Text = Wanted.ToString)
-                If Chosen Is Nothing Then Chosen = Buttons.First()
-                Chosen.PerformClick()
+                Dim Chosen = If(Buttons.FirstOrDefault(Function(B) B.Text = Wanted.ToString), Buttons.First())
+                F.DialogResult = CType([Enum].Parse(GetType(DialogResult), Chosen.Text), DialogResult)
             Else
+                Mark(F)
                 Shown.Add(If(F.Name <> "", F.Name, F.GetType().Name))
                 ' Run after this tick, so that the message boxes the answer opens are answered too.
                 Dim Form As Form = F
@@ -96,6 +96,12 @@ Public Module UI
                 End If
             End If
         Next
+    End Sub
+
+    Private Sub Mark(ByVal F As Form)
+        Handled.Add(F)
+        ' A dialog shown again may be the same form.
+        AddHandler F.VisibleChanged, Sub(Hidden, Args) Handled.Remove(CType(Hidden, Form))
     End Sub
 
     ''' <summary>Calls the private event handler Name of Target, as its event would.</summary>
