@@ -206,6 +206,7 @@ Public Class MainForm
         Dim Hit As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
         If Hit.Type = DataGridViewHitTestType.Cell Or Hit.Type = DataGridViewHitTestType.None Then Exit Sub
         SelColRow(Hit.RowIndex, Hit.ColumnIndex)
+        ContextMenu_RowEdit.Location = Cursor.Position
         DataGridView1_CellMouseUp(sender, New DataGridViewCellMouseEventArgs(Hit.ColumnIndex, Hit.RowIndex, e.X, e.Y, e))
     End Sub
 
