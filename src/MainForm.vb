@@ -101,7 +101,18 @@ Public Class MainForm
 
 
     Private Sub DataGridView1_CellBeginEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DataGridView1.CellBeginEdit
+        ' Mono begins an edit on Ctrl plus a letter or digit, where .NET does not, and its edit box
+        ' would then take Ctrl+V, Ctrl+C and Ctrl+0 from the grid's key handlers.
+        If ModifierKeys = Keys.Control Then e.Cancel = True : Exit Sub
         DataGridView1.ClearSelection()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's CancelEdit (Escape) throws the edit box away with the keyboard focus in it, where .NET
+    ''' gives the focus back to the grid; without this no key reached the grid afterwards.
+    ''' </summary>
+    Private Sub DataGridView1_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
+        AddHandler e.Control.HandleDestroyed, Sub() If Not ContainsFocus Then DataGridView1.Focus()
     End Sub
 
     Private Sub DataGridView1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.SelectionChanged
@@ -200,6 +211,8 @@ Public Class MainForm
     Private Sub DataGridView1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataGridView1.MouseDown
         Dim Hit As DataGridView.HitTestInfo = DataGridView1.HitTest(e.X, e.Y)
         If Hit.Type <> DataGridViewHitTestType.Cell And Hit.Type <> DataGridViewHitTestType.None Then DataGridView1_CellMouseDown(sender, New DataGridViewCellMouseEventArgs(Hit.ColumnIndex, Hit.RowIndex, e.X, e.Y, e))
+        ' Mono selects nothing on a click on the top-left corner; .NET selects every cell.
+        If Hit.Type = DataGridViewHitTestType.TopLeftHeader Then DataGridView1.SelectAll()
     End Sub
 
     Private Sub DataGridView1_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles DataGridView1.MouseUp
@@ -672,7 +685,7 @@ Public Class MainForm
         Dim ck3 As Integer
 
         If SelCol = -1 And SelRow = -1 Then
-            DataGridView1.DefaultCellStyle = MyStyle
+            SetDefaultCellStyle(MyStyle)
             Exit Sub
         End If
 
@@ -716,7 +729,7 @@ Public Class MainForm
         End If
 
         If SelCol = -1 And SelRow = -1 Then
-            DataGridView1.DefaultCellStyle = DefCellStyle
+            SetDefaultCellStyle(DefCellStyle)
             Exit Sub
         End If
 
@@ -741,6 +754,18 @@ Public Class MainForm
         End If
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Mono's grid paints with its DefaultCellStyle as it is set, with no font or colours where the
+    ''' style leaves them empty, and does not repaint. .NET fills them from the grid's defaults, so
+    ''' they are filled here the same way and the grid is repainted at once.
+    ''' </summary>
+    Private Sub SetDefaultCellStyle(ByVal Style As DataGridViewCellStyle)
+        Dim Full As New DataGridViewCellStyle With {.Font = DataGridView1.Font, .BackColor = SystemColors.Window, .ForeColor = SystemColors.ControlText, .SelectionBackColor = SystemColors.Highlight, .SelectionForeColor = SystemColors.HighlightText}
+        Full.ApplyStyle(Style)
+        DataGridView1.DefaultCellStyle = Full
+        DataGridView1.Invalidate()
     End Sub
 
     ''' <summary>
@@ -1036,11 +1061,20 @@ Public Class MainForm
         If e.KeyCode = Keys.V And e.Control = True Then
             Call paste()
         End If
+        ' Mono's grid has no Ctrl+C of its own: the selection is copied in ClipboardCopyMode here.
+        If e.KeyCode = Keys.C And e.Control = True Then
+            Dim Content As DataObject = DataGridView1.GetClipboardContent()
+            If Content IsNot Nothing Then Clipboard.SetDataObject(Content)
+        End If
         ' Read by the wheel handler to tell a zoom from a scroll.
         Key_CTRL = e.Control
     End Sub
 
     Private Sub DataGridView1_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyUp
+        ' Mono also begins an edit on a key's release, where .NET does so on a press only (the
+        ' release of a key that began an edit goes to the edit box): such an edit is cancelled, so
+        ' letting go of Ctrl before V or 0 does not open the cell.
+        If DataGridView1.IsCurrentCellInEditMode Then DataGridView1.CancelEdit()
         If vLenFLG = True Then
             If SelCol <> -1 And SelRow <> -1 Then
                 'CtrlD0の操作であれば調査
@@ -1538,6 +1572,8 @@ RTN:
             Frozen_Row = 0
             DataGridView1.EnableHeadersVisualStyles = True
         End If
+        ' Mono does not repaint the headers when their style changes.
+        DataGridView1.Invalidate()
     End Sub
 
     ''' <summary>

@@ -124,6 +124,19 @@ Public Class GridTests
                                    SelectColumn(F, 1)
                                    F.btn_ClearColor.PerformClick()
                                    Assert.True(F.DataGridView1.Columns(1).DefaultCellStyle.BackColor.IsEmpty)
+                                   ' With everything selected the grid repaints at once, in the new colour.
+                                   Dim Painted As New List(Of Color), Seen As New List(Of Color)
+                                   AddHandler F.DataGridView1.CellPainting, Sub(s, e) If e.RowIndex = 1 AndAlso e.ColumnIndex = 0 Then Painted.Add(e.CellStyle.BackColor)
+                                   For Each Button In {F.btn_Paint, F.btn_ClearColor}
+                                       ClickHeader(F, -1, -1)
+                                       F.DataGridView1.Update()
+                                       Painted.Clear()
+                                       Button.PerformClick()
+                                       F.DataGridView1.Update()
+                                       Seen.Add(Painted.LastOrDefault())
+                                   Next
+                                   Assert.Equal({Color.Yellow, SystemColors.Window}, Seen)
+                                   Assert.Empty(Messages)
                                End Sub)
     End Sub
 
@@ -153,8 +166,14 @@ Public Class GridTests
         RunProgram({Sample()}, Sub(F)
                                    Clipboard.SetText("x" & vbTab & "y" & vbCrLf & "z" & vbCrLf & "w" & vbCrLf & "v" & vbCrLf)
                                    SelectCell(F, 1, 1)
-                                   Raise(F, "DataGridView1_KeyDown", New KeyEventArgs(Keys.V Or Keys.Control))
+                                   ' Ctrl is let go first, as users often do.
+                                   TypeKeys(F, "keydown ctrl keydown v keyup ctrl keyup v")
+                                   Assert.False(F.DataGridView1.IsCurrentCellInEditMode)
                                    Assert.Equal("1|b|10" & vbLf & "2|x|y" & vbLf & "3|z|100" & vbLf & "|w|" & vbLf & "|v|", GridText(F))
+                                   ' A click on the top-left corner selects everything, and Ctrl+C copies it with the headers.
+                                   ClickHeader(F, -1, -1)
+                                   TypeKeys(F, "keydown ctrl keydown c keyup c keyup ctrl")
+                                   Assert.StartsWith(vbTab & "id" & vbTab & "name" & vbTab & "n" & vbTab & vbLf & vbTab & "1" & vbTab & "b" & vbTab & "10", Clipboard.GetText())
                                End Sub)
     End Sub
 
@@ -195,8 +214,13 @@ Public Class GridTests
     <Fact>
     Public Sub FreezesUpToTheSelectedColumnAndUnfreezes()
         RunProgram({Sample()}, Sub(F)
+                                   Dim RedHeaders As Integer = 0
+                                   AddHandler F.DataGridView1.CellPainting, Sub(s, e) If e.RowIndex = -1 AndAlso e.CellStyle.BackColor = Color.Red Then RedHeaders += 1
                                    SelectColumn(F, 1)
+                                   F.DataGridView1.Update()
                                    F.btn_Lock.PerformClick()
+                                   F.DataGridView1.Update()
+                                   Assert.Equal(2, RedHeaders)
                                    Assert.Equal("True,True,False", F.DataGridView1.Columns(0).Frozen & "," & F.DataGridView1.Columns(1).Frozen & "," & F.DataGridView1.Columns(2).Frozen)
                                    Assert.Equal(Color.Red, F.DataGridView1.Columns(1).HeaderCell.Style.BackColor)
                                    F.btn_Lock.PerformClick()
@@ -257,7 +281,7 @@ Public Class GridTests
                                Assert.Equal(2, F.DataGridView1.Rows(0).Tag)
                                ' Ctrl+0 on a row's last field removes it.
                                SelectCell(F, 1, 3)
-                               Raise(F, "DataGridView1_KeyUp", New KeyEventArgs(Keys.D0 Or Keys.Control))
+                               TypeKeys(F, "keydown ctrl keydown 0 keyup 0 keyup ctrl")
                                Assert.Equal(2, F.DataGridView1.Rows(1).Tag)
                                F.btn_Save.PerformClick()
                            End Sub)

@@ -129,6 +129,17 @@ Public Module UI
         ClickHeader(F, Index, -1)
     End Sub
 
+    ''' <summary>Types into the grid through the X server (xdotool's words), so that Mono's grid reads real keys.</summary>
+    Public Sub TypeKeys(ByVal F As MainForm, ByVal Keys As String)
+        F.DataGridView1.Focus()
+        Dim Typist = Process.Start(New ProcessStartInfo("xdotool", "windowfocus --sync " & F.Handle.ToString & " " & Keys) With {.UseShellExecute = False})
+        WaitFor(Function() Typist.HasExited)
+        Dim Until As Date = Now.AddSeconds(0.5)
+        Do While Now < Until
+            Application.DoEvents()
+        Loop
+    End Sub
+
     ''' <summary>Makes one cell current, as a click on it does.</summary>
     Public Sub SelectCell(ByVal F As MainForm, ByVal Row As Integer, ByVal Col As Integer)
         F.DataGridView1.SelectionMode = DataGridViewSelectionMode.CellSelect
