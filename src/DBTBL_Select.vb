@@ -1,6 +1,9 @@
 Public Class DBTBL_Select
 
     Private Sub DBTBL_Select_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono's ShowDialog keeps the DialogResult of the previous showing, so after one OK every
+        ' later Cancel or close returned OK; .NET starts each showing afresh.
+        Me.DialogResult = DialogResult.None
 
     End Sub
 
@@ -36,21 +39,19 @@ Public Class DBTBL_Select
     Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Find.TextChanged
         If txt_Find.Text = "" Then
             txt_Find.Text = "(絞込み文字列)"
-            ListBox1.Visible = True
-            ListBox1_1.Visible = False
-
-            ListBox2.Visible = True
-            ListBox2_1.Visible = False
-
             txt_Find.SelectionStart = 0
             txt_Find.SelectionLength = txt_Find.Text.Length
         End If
 
 
-        ' The placeholder text means no filter. Setting it above raises this event again, and that
-        ' call stops here.
+        ' The placeholder text means no filter, so the full lists show, also when DbAccess puts the
+        ' placeholder back for the next connection. Setting it above raises this event again.
         If txt_Find.Text = "(絞込み文字列)" Then
+            ListBox1.Visible = True
+            ListBox1_1.Visible = False
 
+            ListBox2.Visible = True
+            ListBox2_1.Visible = False
             Exit Sub
 
         End If

@@ -788,6 +788,9 @@ Public Class MainForm
         End If
 
         DataGridView1.Enabled = False
+        ' Mono does not move a hidden anchored control when the window is resized, so the panel is
+        ' put back at the right edge, 2 pixels in as designed, before it shows.
+        Panel_Sort.Left = ClientSize.Width - Panel_Sort.Width - 2
         Panel_Sort.Visible = True
         ListBox_Sort.Items.Clear()
         ListBox_SortSelKey.Items.Clear()
@@ -806,6 +809,7 @@ Public Class MainForm
     Private Sub btn_Sort_OK_Click(sender As System.Object, e As System.EventArgs) Handles btn_Sort_OK.Click
         Dim wColKeyName As String = ""
         Panel_Sort.Visible = False
+        DataGridView1.Enabled = True
         'Sort用のキー作成
         If ListBox_SortSelKey_Index.Items.Count = 0 Then Exit Sub
         wColKeyName = ListBox_SortSelKey_Index.Items.Item(0)
@@ -814,7 +818,6 @@ Public Class MainForm
         Next
         CsvSort(wColKeyName)
         lbl_Msg.Text = "ソート完了"
-        DataGridView1.Enabled = True
 
     End Sub
 

@@ -5,6 +5,9 @@ Public Class SaveOption
     ''' each time the dialog opens.
     ''' </summary>
     Private Sub SaveOption_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        ' Mono's ShowDialog keeps the DialogResult of the previous showing, so after one OK every
+        ' later Cancel or close returned OK; .NET starts each showing afresh.
+        Me.DialogResult = DialogResult.None
 
         ' Is compares references, so this matches only the same instance GetEncoding returns; any
         ' other encoding shows as UTF-8.

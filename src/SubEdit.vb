@@ -39,6 +39,15 @@ Public Class SubEdit
         End If
     End Sub
 
+    ''' <summary>
+    ''' Mono centres the dialog on the main window even where that puts it off the screen; .NET
+    ''' keeps a centred dialog inside the screen's working area, so it is moved in here.
+    ''' </summary>
+    Private Sub SubEdit_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        Dim Area As Rectangle = Screen.FromControl(Me).WorkingArea
+        Location = New Point(Math.Max(Area.Left, Math.Min(Left, Area.Right - Width)), Math.Max(Area.Top, Math.Min(Top, Area.Bottom - Height)))
+    End Sub
+
     Private Sub HScrollBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar1.Scroll
         ' The scroll bar runs backwards: 20 minus the new value plus 1 gives the digit count. For
         ' example, value 20 gives 1 digit and value 1 gives 20, which matches the designer's

@@ -99,16 +99,25 @@ Public Class DbTests
     <Fact>
     Public Sub TableListButtonLoadsTheListIntoTheGrid()
         Dim FilePath = Database()
+        Dim FullLists As New List(Of Boolean)
         RunProgram({WriteFile("db.csv", "a" & vbCrLf & "1" & vbCrLf, SJIS())}, Sub(F)
                                                                                  Dialogs("DbAccess") = Sub(D)
                                                                                                            Connect(D, FilePath)
                                                                                                            CType(D, DbAccess).btn_Connection.PerformClick()
                                                                                                        End Sub
-                                                                                 Dialogs("DBTBL_Select") = Sub(D) CType(D, DBTBL_Select).btn_GetTBL_List.PerformClick()
+                                                                                 Dialogs("DBTBL_Select") = Sub(D)
+                                                                                                               Dim S = CType(D, DBTBL_Select)
+                                                                                                               FullLists.Add(S.ListBox1.Visible)
+                                                                                                               S.txt_Find.Text = "OTH"
+                                                                                                               S.btn_GetTBL_List.PerformClick()
+                                                                                                           End Sub
                                                                                  F.btn_DB.PerformClick()
                                                                                  Assert.Equal("No|Table_ID|TYPE", F.DataGridView1.Columns(0).HeaderText & "|" & F.DataGridView1.Columns(1).HeaderText & "|" & F.DataGridView1.Columns(2).HeaderText)
                                                                                  Assert.Equal("1|other|-" & vbLf & "2|t|-" & vbLf & "3|sqlite_master|SYSTEM", GridText(F))
+                                                                                 ' The next connection shows the full lists again, not the last filter.
+                                                                                 F.btn_DB.PerformClick()
                                                                              End Sub)
+        Assert.Equal({True, True}, FullLists)
     End Sub
 
     <Fact>

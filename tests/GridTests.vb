@@ -56,6 +56,10 @@ Public Class GridTests
         RunProgram({File}, Sub(F)
                                Assert.Equal("a|b" & vbLf & "1|2", GridText(F))
                                Assert.Equal("Col_0", F.DataGridView1.Columns(0).HeaderText)
+                               ' Cancel after an earlier OK reads the next file as detected.
+                               Dialogs("LoadOption") = Sub(D) CType(D, CSVEditor_MIRORIO.LoadOption).Button2.PerformClick()
+                               Raise(F, "DataGridView1_DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {Sample()}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                               Assert.Equal("id|name|n" & vbLf & "1|b|10" & vbLf & "2|a|9" & vbLf & "3|c|100", GridText(F))
                            End Sub,
                    Sub(F)
                        F.Chk_LoadOption.Checked = True
@@ -102,7 +106,11 @@ Public Class GridTests
                                Dialogs("DialogForm") = Sub(D) SaveFileAs(D, Target)
                                F.btn_SaveAS.PerformClick()
                                Assert.Equal(Target, F.FilePath)
+                               ' Cancel after an earlier OK opens no save file dialog.
+                               Dialogs("SaveOption") = Sub(D) CType(D, SaveOption).Button2.PerformClick()
+                               F.btn_SaveAS.PerformClick()
                            End Sub)
+        Assert.Equal({"SaveOption", "DialogForm", "SaveOption"}, Shown)
         Assert.Equal("TrueTrueTrue", Seen)
         Assert.Equal("""a"",""b""" & vbCrLf & """1"",""漢""" & vbCrLf, IO.File.ReadAllText(Target, Encoding.UTF8))
     End Sub
@@ -156,8 +164,12 @@ Public Class GridTests
                                    SortBy(1, True)
                                    Assert.Equal("3|c|100" & vbLf & "1|b|10" & vbLf & "2|a|9", GridText(F))
                                    F.btn_Sort.PerformClick()
+                                   Assert.Equal(F.ClientSize.Width - 2, F.Panel_Sort.Right)
                                    F.btn_Sort_Cancel.PerformClick()
                                    Assert.False(F.Panel_Sort.Visible)
+                                   F.btn_Sort.PerformClick()
+                                   F.btn_Sort_OK.PerformClick()
+                                   Assert.True(F.DataGridView1.Enabled)
                                End Sub)
     End Sub
 

@@ -3,6 +3,9 @@ Public Class SubEditTests
     Private Const Data As String = "code,name,date,num" & vbCrLf & "7, ab ,2019/05/01,1234.5" & vbCrLf & "-5,Cd,2020/01/15 13:45:00,x" & vbCrLf
 
     ''' <summary>Selects the columns, opens SubEdit with btn_Edit, sets it up and presses OK; returns the headers and the grid.</summary>
+    ''' <summary>Whether the last SubEdit shown had its title bar and left edge on the screen.</summary>
+    Private Shared OnScreen As Boolean
+
     Private Shared Function Edit(ByVal Cols As Integer(), ByVal Setup As Action(Of SubEdit), Optional ByVal Text As String = Data) As String
         Dim Result As String = ""
         RunProgram({WriteFile("edit.csv", Text, SJIS())}, Sub(F)
@@ -12,10 +15,15 @@ Public Class SubEditTests
                                                               Next
                                                               Dialogs("SubEdit") = Sub(D)
                                                                                        Dim S = CType(D, SubEdit)
+                                                                                       Dim Area = Screen.FromControl(S).WorkingArea
+                                                                                       OnScreen = S.Left >= Area.Left AndAlso S.Top >= Area.Top
                                                                                        Setup(S)
                                                                                        S.btn_OK.PerformClick()
                                                                                        If S.Visible Then S.Close()
                                                                                    End Sub
+                                                              ' Where Mono centres it on the main window at its default size, with a window manager.
+                                                              Forms.SubEdit.StartPosition = FormStartPosition.Manual
+                                                              Forms.SubEdit.Location = New Point(-60, -40)
                                                               F.btn_Edit.PerformClick()
                                                               Dim G = F.DataGridView1
                                                               Result = String.Join("|", Enumerable.Range(0, G.ColumnCount - 1).Select(Function(C) G.Columns(C).HeaderText)) & vbLf & GridText(F)
@@ -37,6 +45,7 @@ Public Class SubEditTests
         Assert.StartsWith("code|name|date|num" & vbLf & "+007|", Grid)
         Assert.Contains(vbLf & "-005|", Grid)
         AssertCompleted()
+        Assert.True(OnScreen)
     End Sub
 
     <Fact>
