@@ -46,6 +46,12 @@ Public Class MainForm
         My.Settings("Height") = Me.Height 'フォーム寸法
 
         My.Settings("WindowState") = Me.WindowState.ToString '最大化,最小化,標準サイズの状態を保存
+        ' Mono reports Normal for a window that the window manager has maximized. Such a window
+        ' covers the screen's working area, so it is saved as Maximized.
+        If Me.WindowState = FormWindowState.Normal AndAlso Me.Bounds.Contains(Screen.FromControl(Me).WorkingArea) Then My.Settings("WindowState") = FormWindowState.Maximized.ToString
+        ' Mono leaves the tray icon to its finalizer, which then hangs or fails on the closed display
+        ' and keeps the process from ending; the icon is taken away now, as .NET does on closing.
+        NotifyIcon1.Dispose()
     End Sub
 
     Private Sub MainForm_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load

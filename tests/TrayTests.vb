@@ -29,12 +29,20 @@ Public Class TrayTests
 
     <Fact>
     Public Sub ExitClosesTheProgramAndSavesTheWindowSize()
+        Dim Settings = CSVEditor_MIRORIO.My.MySettings.Default
         RunProgram({AnyFile()}, Sub(F)
                                     F.Width = 777
                                     F.ExitToolStripMenuItem.PerformClick()
                                     Assert.True(F.IsDisposed)
+                                    ' The tray icon goes with the window: left to its finalizer, it kept Mono from exiting.
+                                    Assert.Null(F.NotifyIcon1.Icon)
                                 End Sub)
-        Assert.Equal(777, CSVEditor_MIRORIO.My.MySettings.Default.Width)
+        Assert.Equal(777, Settings.Width)
+        Assert.Equal("Normal", Settings.WindowState)
+        ' Mono reports a window that the window manager maximized as Normal, covering the working area.
+        RunProgram({AnyFile()}, Sub(F) F.Bounds = Screen.FromControl(F).WorkingArea)
+        Assert.Equal("Maximized", Settings.WindowState)
+        Settings.WindowState = "Normal"
     End Sub
 
     <Fact>
