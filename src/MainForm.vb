@@ -129,7 +129,8 @@ Public Class MainForm
     ''' <summary>
     ''' Stores the selection for the other actions. SelRow = -1 means whole columns are selected,
     ''' SelCol = -1 means whole rows, and both -1 means everything. Paint, clear, find, paste,
-    ''' insert, delete and lock branch on these values.
+    ''' insert, delete and lock branch on these values. An edit is cancelled only while one is open:
+    ''' Mono's CancelEdit on the new row moves the current cell there and drops the selection.
     ''' </summary>
     Private Sub SelColRow(ByVal RowIndex As Object, ByVal ColumnIndex As Object)
         Dim SelCol_View As Integer
@@ -147,7 +148,7 @@ Public Class MainForm
 
         If SelCol = -1 And SelRow = -1 Then
             lbl_Msg.Text = "全体を選択中"
-            DataGridView1.CancelEdit()
+            If DataGridView1.IsCurrentCellInEditMode Then DataGridView1.CancelEdit()
             DataGridView1.EndEdit()
             Exit Sub
         End If
@@ -159,12 +160,12 @@ Public Class MainForm
             lbl_Msg.Text = "新規追加  " & SelRow_View & "行目  " & SelCol_View & "列目"
         ElseIf SelRow = -1 Then
             lbl_Msg.Text = "列選択  " & SelCol_View & "列目"
-            DataGridView1.CancelEdit()
+            If DataGridView1.IsCurrentCellInEditMode Then DataGridView1.CancelEdit()
             DataGridView1.EndEdit()
         Else
             If SelCol = -1 Then
                 lbl_Msg.Text = "行選択  " & SelRow_View & "行目"
-                DataGridView1.CancelEdit()
+                If DataGridView1.IsCurrentCellInEditMode Then DataGridView1.CancelEdit()
                 DataGridView1.EndEdit()
             Else
                 lbl_Msg.Text = "選択中  " & SelRow_View & "行目  " & SelCol_View & "列目"
@@ -1084,6 +1085,9 @@ Public Class MainForm
         ' release of a key that began an edit goes to the edit box): such an edit is cancelled, so
         ' letting go of Ctrl before V or 0 does not open the cell.
         If DataGridView1.IsCurrentCellInEditMode Then DataGridView1.CancelEdit()
+        ' The grid's own Ctrl+0 puts DBNull.Value in the cell, which Save, Find and the filter read
+        ' as a String: the cell is left empty instead, as a cleared one is.
+        If IsDBNull(DataGridView1.CurrentCell?.Value) Then DataGridView1.CurrentCell.Value = Nothing
         If vLenFLG = True Then
             If SelCol <> -1 And SelRow <> -1 Then
                 'CtrlD0の操作であれば調査
@@ -1385,11 +1389,13 @@ RTN:
 
     ''' <summary>
     ''' Mono's grid keeps the cell font and row heights it started with, so the zoomed font of
-    ''' Panel2 is handed on to the cells and the rows are made to fit it.
+    ''' Panel2 is handed on to the cells and the rows are made to fit it. Mono draws nothing of a
+    ''' line taller than the row less 4 px, and kana come from a taller fallback font, so a line
+    ''' of kana and Latin text is measured.
     ''' </summary>
     Private Sub ZoomGrid()
         DataGridView1.DefaultCellStyle.Font = Panel2.Font
-        DataGridView1.RowTemplate.Height = Panel2.Font.Height + 9
+        DataGridView1.RowTemplate.Height = TextRenderer.MeasureText("あA", Panel2.Font).Height + 4
         For Each Row As DataGridViewRow In DataGridView1.Rows
             Row.Height = DataGridView1.RowTemplate.Height
         Next

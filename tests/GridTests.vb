@@ -121,7 +121,10 @@ Public Class GridTests
                                    SelectRow(F, 0)
                                    F.btn_Paint.PerformClick()
                                    Assert.Equal(Color.Yellow, F.DataGridView1.Rows(0).DefaultCellStyle.BackColor)
+                                   ' Also with the current cell on the new row.
+                                   SelectCell(F, F.DataGridView1.RowCount - 1, 0)
                                    SelectColumn(F, 1)
+                                   Assert.True(F.DataGridView1.Columns(1).Selected)
                                    F.btn_Paint.PerformClick()
                                    Assert.Equal(Color.LimeGreen, F.DataGridView1.Columns(1).DefaultCellStyle.BackColor)
                                    SelectCell(F, 2, 2)
@@ -276,6 +279,11 @@ Public Class GridTests
                                    F.lbl_Zoom.PerformClick()
                                    Assert.Equal(10.0F, F.DataGridView1.DefaultCellStyle.Font.Size)
                                    Assert.True(F.DataGridView1.Rows(0).Height < Height)
+                                   ' At 300 % a row of kana still fits: Mono draws no line taller than the row less 4 px.
+                                   F.DataGridView1.Rows(0).Cells(1).Value = "りんご"
+                                   F.lbl_Zoom.Text = "290"
+                                   Raise(F, "DataGridView1_MouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 120))
+                                   Assert.InRange(F.DataGridView1.Rows(0).GetPreferredHeight(0, DataGridViewAutoSizeRowMode.AllCells, True), 40, F.DataGridView1.Rows(0).Height - 4)
                                End Sub)
     End Sub
 
@@ -295,11 +303,14 @@ Public Class GridTests
                                SelectCell(F, 1, 3)
                                TypeKeys(F, "keydown ctrl keydown 0 keyup 0 keyup ctrl")
                                Assert.Equal(2, F.DataGridView1.Rows(1).Tag)
+                               ' On any other field it leaves the field empty.
+                               SelectCell(F, 1, 0)
+                               TypeKeys(F, "keydown ctrl keydown 0 keyup 0 keyup ctrl")
                                F.btn_Save.PerformClick()
                            End Sub)
         Assert.Equal("このファイルは可変長レコードとして読み込まれました。", Messages(0))
         Assert.StartsWith("このセルに値を追加しますか？", Messages(1))
-        Assert.Equal("a,b,c,NewlCol1" & vbCrLf & "1,2,x" & vbCrLf & "3,4,5" & vbCrLf, IO.File.ReadAllText(File, SJIS()))
+        Assert.Equal("a,b,c,NewlCol1" & vbCrLf & "1,2,x" & vbCrLf & ",4,5" & vbCrLf, IO.File.ReadAllText(File, SJIS()))
     End Sub
 
 End Class
