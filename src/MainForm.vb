@@ -52,6 +52,12 @@ Public Class MainForm
         ' Mono leaves the tray icon to its finalizer, which then hangs or fails on the closed display
         ' and keeps the process from ending; the icon is taken away now, as .NET does on closing.
         NotifyIcon1.Dispose()
+        ' Mono leaves the dialogs' default instances to their finalizers, which can fail on this
+        ' window's disposed fonts at exit (after a message box over a dialog) and end the process with
+        ' 255; they are disposed now, while this window still stands.
+        For Each F As Form In {My.Forms.m_DbAccess, My.Forms.m_DBTBL_Select, My.Forms.m_SubEdit, My.Forms.m_frmLicense, My.Forms.m_LoadOption, My.Forms.m_SaveOption, My.Forms.m_ProgressDLG, My.Forms.m_SplashScreen1}
+            If F IsNot Nothing Then F.Dispose()
+        Next
     End Sub
 
     Private Sub MainForm_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
