@@ -60,6 +60,14 @@ Public Class MainForm
         Next
     End Sub
 
+    ''' <summary>
+    ''' Mono maps the window Normal whatever state Load set, and iconifies it only after Shown, so a
+    ''' saved Minimized state is set again then.
+    ''' </summary>
+    Private Sub MainForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        If My.Settings("WindowState") = "Minimized" Then BeginInvoke(New Action(Sub() Me.WindowState = FormWindowState.Minimized))
+    End Sub
+
     Private Sub MainForm_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
 

@@ -2,10 +2,10 @@ Public Class SubEditTests
 
     Private Const Data As String = "code,name,date,num" & vbCrLf & "7, ab ,2019/05/01,1234.5" & vbCrLf & "-5,Cd,2020/01/15 13:45:00,x" & vbCrLf
 
-    ''' <summary>Selects the columns, opens SubEdit with btn_Edit, sets it up and presses OK; returns the headers and the grid.</summary>
     ''' <summary>Whether the last SubEdit shown had its title bar and left edge on the screen.</summary>
     Private Shared OnScreen As Boolean
 
+    ''' <summary>Selects the columns, opens SubEdit with btn_Edit, sets it up and presses OK; returns the headers and the grid.</summary>
     Private Shared Function Edit(ByVal Cols As Integer(), ByVal Setup As Action(Of SubEdit), Optional ByVal Text As String = Data) As String
         Dim Result As String = ""
         RunProgram({WriteFile("edit.csv", Text, SJIS())}, Sub(F)
