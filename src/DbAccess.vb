@@ -231,9 +231,11 @@ Public Class DbAccess
 
                         Do While DBA.Read
                             ProgressDLG.ProgressBar1.Value = cnt
-                            If cnt = 0 AndAlso MainForm.MidashiFLG Then
+                            ' The columns are made on the first record; without the header flag they
+                            ' are named as a file's are.
+                            If cnt = 0 Then
                                 For cnt1 = 0 To DBA.FieldCount - 1
-                                    MainForm.DataGridView1.Columns.Add("Col_" & cnt1.ToString, DBA.GetName(cnt1))
+                                    MainForm.DataGridView1.Columns.Add("Col_" & cnt1.ToString, If(MainForm.MidashiFLG, DBA.GetName(cnt1), "Col_" & cnt1.ToString))
                                     MainForm.lbl_Msg.Text = "列展開・・・" & (cnt1 + 1).ToString & "列目"
                                     MainForm.DataGridView1.Columns("Col_" & cnt1.ToString).SortMode = DataGridViewColumnSortMode.NotSortable
                                     If DateAdd(DateInterval.Second, 1, tdt) < Now Then

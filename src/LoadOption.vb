@@ -13,7 +13,7 @@ Public Class LoadOption
             Rdib_Enc_UTF8.Checked = True
         End If
 
-        ' If no preset matches, the designer default (CRLF) stays checked.
+        ' If no preset matches, the custom option is checked and shows the line ending.
         If MainForm.CRLF_CODE = Chr(13) & Chr(10) Then
 
             Rdib_CRLF.Checked = True
@@ -26,12 +26,15 @@ Public Class LoadOption
 
             Rdib_LF.Checked = True
         End If
+        If MainForm.CRLF_CODE <> vbCrLf AndAlso MainForm.CRLF_CODE <> vbCr AndAlso MainForm.CRLF_CODE <> vbLf Then
+            Rdib_CRLF_User.Checked = True
+        End If
         If Rdib_CRLF_User.Checked = True Then
 
             txt_CRLF_CODE.Text = MainForm.CRLF_CODE
         End If
 
-        ' If no preset matches, the designer default (comma) stays checked.
+        ' If no preset matches, the custom option is checked and shows the delimiter.
         If MainForm.DLMT = "," Then
 
             Rdib_DLMT_1.Checked = True
@@ -47,6 +50,9 @@ Public Class LoadOption
         If MainForm.DLMT = " " Then
 
             Rdib_DLMT_4.Checked = True
+        End If
+        If MainForm.DLMT <> "," AndAlso MainForm.DLMT <> "." AndAlso MainForm.DLMT <> vbTab AndAlso MainForm.DLMT <> " " Then
+            Rdib_DLMT_5.Checked = True
         End If
         If Rdib_DLMT_5.Checked = True Then
 

@@ -42,8 +42,9 @@ Public Class MainForm
     ''' </summary>
     Private Sub MainForm_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        My.Settings("Width") = Me.Width 'フォーム寸法
-        My.Settings("Height") = Me.Height 'フォーム寸法
+        ' A minimized window saves the size it is restored to, not the size of its icon.
+        My.Settings("Width") = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Width, Me.Width) 'フォーム寸法
+        My.Settings("Height") = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Height, Me.Height) 'フォーム寸法
 
         My.Settings("WindowState") = Me.WindowState.ToString '最大化,最小化,標準サイズの状態を保存
         ' Mono reports Normal for a window that the window manager has maximized. Such a window
@@ -109,9 +110,8 @@ Public Class MainForm
                         Call LoadCSV(FilePath)
                         lbl_FilePath.Text = FilePath
                     Else
-                        ' The executable is named without a folder, so it must be found from the
-                        ' current directory or the search path.
-                        Shell(My.Application.Info.AssemblyName & ".exe " & """" & Files(i) & """", AppWinStyle.NormalFocus)
+                        ' The executable is named with its folder, whatever the current directory.
+                        Shell("""" & Application.ExecutablePath & """ """ & Files(i) & """", AppWinStyle.NormalFocus)
                     End If
                 End If
             Next
@@ -404,10 +404,12 @@ Public Class MainForm
                 ' Empty lines produce no row and add nothing to an open quoted field.
                 If cELLSTR(i) <> "" Then
                     '区切り文字の判定
+                    ' A line with neither a tab nor a comma, such as a single field, keeps the
+                    ' delimiter found so far.
                     If LoadOptionFLG = False Then
                         If InStr(cELLSTR(i), vbTab) Then
                             DLMT = vbTab
-                        Else
+                        ElseIf InStr(cELLSTR(i), ",") Then
                             DLMT = ","
                         End If
                     End If
@@ -457,8 +459,11 @@ Public Class MainForm
 
                         ColCount = 0
                         FragFLG = False
+                        ' The first record makes the columns, even where blank lines come before it
+                        ' or it spans several lines.
+                        Dim FirstRecord As Boolean = (DataGridView1.ColumnCount = 0)
 
-                        If i = 0 Then
+                        If FirstRecord Then
                             If MidashiFLG = True Then
                                 For ck As Integer = 0 To SubStr.Count - 1
                                     DataGridView1.Columns.Add("Col_" & ck.ToString, SubStr(ck))
@@ -502,7 +507,7 @@ Public Class MainForm
 
                         ' With MidashiFLG the first record supplies the headers only and is not
                         ' added as a row.
-                        If Not (MidashiFLG = True And i = 0) Then
+                        If Not (MidashiFLG = True And FirstRecord) Then
                             DataGridView1.Rows.Add()
                             For ck As Integer = 0 To SubStr.Count - 1
                                 DataGridView1.Rows(RowCount).Cells(ck).Value = SubStr(ck)
@@ -1208,6 +1213,12 @@ Public Class MainForm
                 NewCol.HeaderText = NewCol.Name
                 NewColNumber = NewColNumber + 1
                 DataGridView1.Columns.Insert(SelCol, NewCol)
+                ' A row whose last field moved right of the new column keeps it.
+                If vLenFLG = True Then
+                    For c1 = 0 To DataGridView1.RowCount - 2
+                        If CInt(DataGridView1.Rows(c1).Tag) >= SelCol Then DataGridView1.Rows(c1).Tag = DataGridView1.Rows(c1).Tag + 1
+                    Next
+                End If
             Else
                 DataGridView1.Rows.Insert(SelRow)
             End If
@@ -1417,8 +1428,8 @@ RTN:
 
     Private Sub btn_DB_Click(sender As System.Object, e As System.EventArgs) Handles btn_DB.Click
         Dim MSG As String
-        ' A relative path, so the check uses the current directory.
-        If My.Computer.FileSystem.FileExists("DBAccessClass.dll") = False Then
+        ' Looked for in the program's own folder, whatever the current directory.
+        If My.Computer.FileSystem.FileExists(Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location), "DBAccessClass.dll")) = False Then
             MSG = "データベース接続用の外部モジュール「DBAccessClass.dll」がロード出来ませんでした。「CSVEditor_MIRORIO.exe」と同じフォルダに外部モジュールが存在しません。"
             MsgBox(MSG, MsgBoxStyle.Critical, "ERROR")
             Exit Sub
@@ -1470,11 +1481,12 @@ RTN:
 
         SUBKEY.SetValue("", description)
 
-        SUBKEY = SUBKEY.CreateSubKey("shell\" & key)
+        ' Each key is closed before the next is opened from the root.
+        SUBKEY.Close() : SUBKEY = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(commandName & "\shell\" & key)
 
         SUBKEY.SetValue("", shellName)
 
-        SUBKEY = SUBKEY.CreateSubKey("command")
+        SUBKEY.Close() : SUBKEY = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(commandName & "\shell\" & key & "\command")
         SUBKEY.SetValue("", wCommand)
         SUBKEY.Close()
 
@@ -1519,11 +1531,12 @@ RTN:
 
         SUBKEY.SetValue("", description)
 
-        SUBKEY = SUBKEY.CreateSubKey("shell\" & key)
+        ' Each key is closed before the next is opened from the root.
+        SUBKEY.Close() : SUBKEY = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(commandName & "\shell\" & key)
 
         SUBKEY.SetValue("", shellName)
 
-        SUBKEY = SUBKEY.CreateSubKey("command")
+        SUBKEY.Close() : SUBKEY = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(commandName & "\shell\" & key & "\command")
         SUBKEY.SetValue("", wCommand)
         SUBKEY.Close()
 

@@ -144,7 +144,7 @@ Public Class SubEdit
                 ' The last grid row is never edited. The combine step relies on RowCount - 2 being
                 ' the final row it sees.
                 For wCnt As Integer = 0 To .RowCount - 2
-                    ProgressDLG.ProgressBar1.Value = iCol * wCnt
+                    ProgressDLG.ProgressBar1.Value = iCol * .RowCount + wCnt
                     With .Rows(wCnt)
                         Dim wDataCellValue As String = .Cells(wSelCol).Value
 
@@ -194,8 +194,8 @@ Public Class SubEdit
                         If RadioButton3.Checked Then
                             ' A value longer than the target length is left as it is. For example,
                             ' with length 5, "ab" becomes "   ab" on the left or "ab   " on the
-                            ' right.
-                            If wDataCellValue.Length <= CInt(txt_SP_Len.Text) Then
+                            ' right, and a cell never filled becomes five spaces.
+                            If Len(wDataCellValue) <= CInt(txt_SP_Len.Text) Then
                                 If Rdib_LSPACE.Checked Then
                                     wDataCellValue = Microsoft.VisualBasic.Right(Space(CInt(txt_SP_Len.Text)) & wDataCellValue, CInt(txt_SP_Len.Text))
                                 End If

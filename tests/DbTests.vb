@@ -22,15 +22,22 @@ Public Class DbTests
     Public Sub DbButtonRefusesWithoutTheModuleAndListsProvidersWithIt()
         Dim Providers As String() = Nothing
         Dim Here = Directory.GetCurrentDirectory()
+        Dim ModuleFile = Path.Combine(Path.GetDirectoryName(GetType(MainForm).Assembly.Location), "DBAccessClass.dll")
         RunProgram({WriteFile("db.csv", "a" & vbCrLf & "1" & vbCrLf, SJIS())}, Sub(F)
-                                                                                 Directory.SetCurrentDirectory(Path.GetTempPath())
-                                                                                 F.btn_DB.PerformClick()
-                                                                                 Directory.SetCurrentDirectory(Here)
+                                                                                 File.Move(ModuleFile, ModuleFile & ".away")
+                                                                                 Try
+                                                                                     F.btn_DB.PerformClick()
+                                                                                 Finally
+                                                                                     File.Move(ModuleFile & ".away", ModuleFile)
+                                                                                 End Try
                                                                                  Dialogs("DbAccess") = Sub(D)
                                                                                                            Providers = CType(D, DbAccess).cmb_Provider.Items.Cast(Of String).ToArray()
                                                                                                            D.Close()
                                                                                                        End Sub
+                                                                                 ' The module is found beside the program from any current directory.
+                                                                                 Directory.SetCurrentDirectory(Path.GetTempPath())
                                                                                  F.btn_DB.PerformClick()
+                                                                                 Directory.SetCurrentDirectory(Here)
                                                                              End Sub)
         Assert.Contains("DBAccessClass.dll", Messages.Single())
         Assert.Equal({"SQLOLEDB", "MSDAORA", "OraOLEDB.Oracle", "ODP", "Microsoft.Jet.OLEDB.4.0", "Microsoft.ACE.OLEDB.12.0"}, Providers)
@@ -85,12 +92,16 @@ Public Class DbTests
                                                                                  Dialogs("SaveOption") = Sub(D) CType(D, SaveOption).Button1.PerformClick()
                                                                                  Dialogs("DialogForm") = Sub(D) SaveFileAs(D, Saved)
                                                                                  F.btn_Save.PerformClick()
+                                                                                 ' Without the header flag the columns are named as a file's are.
+                                                                                 F.MidashiFLG = False
+                                                                                 F.btn_DB.PerformClick()
+                                                                                 Assert.Equal("Col_0|Col_1" & vbLf & "1|a", F.DataGridView1.Columns(0).HeaderText & "|" & F.DataGridView1.Columns(1).HeaderText & vbLf & GridText(F).Split(vbLf)(0))
                                                                              End Sub)
         Assert.Equal("other,t/sqlite_master", Lists)
         Assert.Equal("other", Filtered)
         Assert.StartsWith("id,name" & vbCrLf & "1,a" & vbCrLf & "2,<NULL>" & vbCrLf, File.ReadAllText(Saved, SJIS()))
         Assert.Equal("5", Count)
-        Assert.Equal(3, Messages.Count)
+        Assert.Equal(6, Messages.Count)
         Assert.StartsWith("改行コードを含んだセルが存在します。", Messages(0))
         Assert.StartsWith("カンマを含んだセルが存在します。", Messages(1))
         Assert.StartsWith("ＴＡＢコードを含んだセルが存在します。", Messages(2))

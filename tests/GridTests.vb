@@ -52,7 +52,7 @@ Public Class GridTests
     <Fact>
     Public Sub LoadOptionsChosenBeforeTheFirstOpen()
         Dim File = WriteFile("opt.txt", "a;b" & vbLf & "1;2" & vbLf, New UTF8Encoding(False))
-        Dim ShownSJIS As Boolean
+        Dim ShownSJIS As Boolean, ShownCustom As String = ""
         RunProgram({File}, Sub(F)
                                Assert.Equal("a|b" & vbLf & "1|2", GridText(F))
                                Assert.Equal("Col_0", F.DataGridView1.Columns(0).HeaderText)
@@ -63,28 +63,31 @@ Public Class GridTests
                            End Sub,
                    Sub(F)
                        F.Chk_LoadOption.Checked = True
+                       ' A custom delimiter and line ending, as a Save As leaves them, show and stay on OK.
+                       F.DLMT = ";" : F.CRLF_CODE = "#"
                        Dialogs("LoadOption") = Sub(D)
                                                    Dim L = CType(D, CSVEditor_MIRORIO.LoadOption)
                                                    ShownSJIS = L.Rdib_Enc_SJIS.Checked
+                                                   ShownCustom = L.Rdib_DLMT_5.Checked & L.txt_DLM.Text & L.Rdib_CRLF_User.Checked & L.txt_CRLF_CODE.Text
                                                    L.Rdib_Enc_UTF8.Checked = True
                                                    L.Rdib_LF.Checked = True
-                                                   L.Rdib_DLMT_5.Checked = True
-                                                   L.txt_DLM.Text = ";"
                                                    L.Chk_MIDASHI.Checked = False
                                                    L.Button1.PerformClick()
                                                End Sub
                    End Sub)
         Assert.True(ShownSJIS)
+        Assert.Equal("True;True#", ShownCustom)
     End Sub
 
     <Fact>
     Public Sub SaveOverwritesWithTheFilesOwnSettings()
-        Dim File = WriteFile("save.tsv", "a" & vbTab & "名" & vbLf & "1" & vbTab & "漢字" & vbLf, SJIS())
+        ' A line of one field keeps the tab delimiter.
+        Dim File = WriteFile("save.tsv", "a" & vbTab & "名" & vbLf & "1" & vbTab & "漢字" & vbLf & "x" & vbLf, SJIS())
         RunProgram({File}, Sub(F)
                                F.DataGridView1.Rows(0).Cells(0).Value = "9"
                                F.btn_Save.PerformClick()
                            End Sub)
-        Assert.Equal("a" & vbTab & "名" & vbLf & "9" & vbTab & "漢字" & vbLf, IO.File.ReadAllText(File, SJIS()))
+        Assert.Equal("a" & vbTab & "名" & vbLf & "9" & vbTab & "漢字" & vbLf & "x" & vbLf, IO.File.ReadAllText(File, SJIS()))
     End Sub
 
     <Fact>
@@ -306,11 +309,15 @@ Public Class GridTests
                                ' On any other field it leaves the field empty.
                                SelectCell(F, 1, 0)
                                TypeKeys(F, "keydown ctrl keydown 0 keyup 0 keyup ctrl")
+                               ' A column inserted before the last fields keeps them.
+                               F.DataGridView1.Refresh()
+                               ClickHeader(F, -1, 0, MouseButtons.Right)
+                               F.挿入ToolStripMenuItem.PerformClick()
                                F.btn_Save.PerformClick()
                            End Sub)
         Assert.Equal("このファイルは可変長レコードとして読み込まれました。", Messages(0))
         Assert.StartsWith("このセルに値を追加しますか？", Messages(1))
-        Assert.Equal("a,b,c,NewlCol1" & vbCrLf & "1,2,x" & vbCrLf & ",4,5" & vbCrLf, IO.File.ReadAllText(File, SJIS()))
+        Assert.Equal("NewCol2,a,b,c,NewlCol1" & vbCrLf & ",1,2,x" & vbCrLf & ",,4,5" & vbCrLf, IO.File.ReadAllText(File, SJIS()))
     End Sub
 
 End Class

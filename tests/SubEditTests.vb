@@ -61,6 +61,12 @@ Public Class SubEditTests
                              End Sub)
         Assert.Contains("|  ab |", Grid)
         Assert.Contains("|   Cd|", Grid)
+        ' A field a short record never filled is padded too.
+        Assert.EndsWith(vbLf & "7|     " & vbLf & "8|   ab", Edit({1}, Sub(S)
+                                                                     S.RadioButton3.Checked = True
+                                                                     S.txt_SP_Len.Text = "5"
+                                                                     S.Rdib_LSPACE.Checked = True
+                                                                 End Sub, "code,name" & vbCrLf & "7" & vbCrLf & "8,ab" & vbCrLf))
     End Sub
 
     <Fact>
