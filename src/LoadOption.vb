@@ -14,15 +14,15 @@ Public Class LoadOption
         End If
 
         ' If no preset matches, the custom option is checked and shows the line ending.
-        If MainForm.CRLF_CODE = Chr(13) & Chr(10) Then
+        If MainForm.CRLF_CODE = vbCrLf Then
 
             Rdib_CRLF.Checked = True
         End If
-        If MainForm.CRLF_CODE = Chr(13) Then
+        If MainForm.CRLF_CODE = vbCr Then
 
             Rdib_CR.Checked = True
         End If
-        If MainForm.CRLF_CODE = Chr(10) Then
+        If MainForm.CRLF_CODE = vbLf Then
 
             Rdib_LF.Checked = True
         End If

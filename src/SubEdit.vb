@@ -445,12 +445,12 @@ Public Class SubEdit
                         If RadioButton9.Checked Then
                             If Rdib_DBCT_OFF.Checked Then
                                 '外す。
-                                If Microsoft.VisualBasic.Left(wDataCellValue, 1) = Chr(&H22) Then
+                                If Microsoft.VisualBasic.Left(wDataCellValue, 1) = ControlChars.Quote Then
                                     ' Only one quote is removed from each end. A lone quote
                                     ' becomes an empty value.
                                     wDataCellValue = Microsoft.VisualBasic.Right(wDataCellValue, wDataCellValue.Length - 1)
                                 End If
-                                If Microsoft.VisualBasic.Right(wDataCellValue, 1) = Chr(&H22) Then
+                                If Microsoft.VisualBasic.Right(wDataCellValue, 1) = ControlChars.Quote Then
                                     wDataCellValue = Microsoft.VisualBasic.Left(wDataCellValue, wDataCellValue.Length - 1)
                                 End If
                             End If
@@ -458,13 +458,13 @@ Public Class SubEdit
                             If Rdib_DBCT_ON.Checked Then
                                 '外した状態「"」で囲んであればそのまま
                                 '外した状態であれば「"」で囲む。
-                                If Microsoft.VisualBasic.Left(wDataCellValue, 1) = Chr(&H22) Then
-                                Else : wDataCellValue = Chr(&H22) & wDataCellValue
+                                If Microsoft.VisualBasic.Left(wDataCellValue, 1) = ControlChars.Quote Then
+                                Else : wDataCellValue = ControlChars.Quote & wDataCellValue
                                 End If
                                 ' A lone quote counts as both opened and closed, so it is left as
                                 ' it is.
-                                If Microsoft.VisualBasic.Right(wDataCellValue, 1) = Chr(&H22) Then
-                                Else : wDataCellValue = wDataCellValue & Chr(&H22)
+                                If Microsoft.VisualBasic.Right(wDataCellValue, 1) = ControlChars.Quote Then
+                                Else : wDataCellValue = wDataCellValue & ControlChars.Quote
                                 End If
                             End If
                             .Cells(wSelCol).Value = wDataCellValue
