@@ -36,7 +36,7 @@ Public Class DBTBL_Select
         txt_Find.SelectionLength = txt_Find.Text.Length
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Find.TextChanged
+    Private Sub txt_Find_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Find.TextChanged
         If txt_Find.Text = "" Then
             txt_Find.Text = "(絞込み文字列)"
             txt_Find.SelectionStart = 0

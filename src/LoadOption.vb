@@ -1,6 +1,6 @@
 Public Class LoadOption
 
-    Private Sub ManualOpenDLG_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LoadOption_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono's ShowDialog keeps the DialogResult of the previous showing, so after one OK every
         ' later Cancel or close returned OK; .NET starts each showing afresh.
         Me.DialogResult = DialogResult.None

@@ -608,7 +608,7 @@ Public Class SubEdit
         inStrCount = UBound(ary)
     End Function
 
-    Private Sub VScrollBar1_Scroll_1(sender As Object, e As ScrollEventArgs) Handles VScrollBar_SP.Scroll
+    Private Sub VScrollBar_SP_Scroll(sender As Object, e As ScrollEventArgs) Handles VScrollBar_SP.Scroll
         ' Scrolling writes the value back into the text box. The Validating handlers cover the
         ' other direction.
         txt_SP_Len.Text = VScrollBar_SP.Value
