@@ -282,18 +282,18 @@ END_RTN:
 
                     If DBA.ErrMSG = "" Then
                         '読込完了表示
-                        Dim datagridviewcol As New DataGridViewTextBoxColumn
-                        datagridviewcol.Name = "EndDummyCol"
-                        datagridviewcol.HeaderText = ""
-                        datagridviewcol.MinimumWidth = 64
-                        datagridviewcol.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-                        datagridviewcol.SortMode = DataGridViewColumnSortMode.NotSortable
-                        datagridviewcol.DefaultCellStyle.BackColor = Color.Gray
-                        datagridviewcol.HeaderCell.Style.BackColor = Color.Gray
-                        datagridviewcol.HeaderCell.Style.SelectionForeColor = Color.Gray
-                        datagridviewcol.HeaderCell.Style.SelectionBackColor = Color.Gray
-                        datagridviewcol.ReadOnly = True
-                        MainForm.DataGridView1.Columns.Add(datagridviewcol)
+                        Dim EndDummyCol As New DataGridViewTextBoxColumn
+                        EndDummyCol.Name = "EndDummyCol"
+                        EndDummyCol.HeaderText = ""
+                        EndDummyCol.MinimumWidth = 64
+                        EndDummyCol.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                        EndDummyCol.SortMode = DataGridViewColumnSortMode.NotSortable
+                        EndDummyCol.DefaultCellStyle.BackColor = Color.Gray
+                        EndDummyCol.HeaderCell.Style.BackColor = Color.Gray
+                        EndDummyCol.HeaderCell.Style.SelectionForeColor = Color.Gray
+                        EndDummyCol.HeaderCell.Style.SelectionBackColor = Color.Gray
+                        EndDummyCol.ReadOnly = True
+                        MainForm.DataGridView1.Columns.Add(EndDummyCol)
 
                         MainForm.DLMT = ","
                         MainForm.lbl_DLMT.Text = "DLMT=(,)"

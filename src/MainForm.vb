@@ -276,7 +276,7 @@ Public Class MainForm
         Dim Cell() As String
         Dim SubStr() As String = Nothing
         Dim STR As String
-        Dim cELLSTR() As String = Nothing
+        Dim LineSTR() As String = Nothing
         Dim FragFLG As Boolean 'フィールド跨ぎＯＮ：　＝　TRUE
         Dim LastTime As Date
         Dim EncByte(2) As Byte '最初の３バイトだけ読む。
@@ -392,29 +392,29 @@ Public Class MainForm
 
             ' Lines are split on the detected ending only, so any other break character stays
             ' inside a line.
-            cELLSTR = Split(STR, CRLF_CODE)
-            ProgressDLG.ProgressBar1.Maximum = cELLSTR.Count
+            LineSTR = Split(STR, CRLF_CODE)
+            ProgressDLG.ProgressBar1.Maximum = LineSTR.Count
             ProgressDLG.StartRTN(Me)
 
             DataGridView1.Visible = False
             ColCount = 0
             FragFLG = False
-            For i = 0 To cELLSTR.Count - 1
+            For i = 0 To LineSTR.Count - 1
                 ProgressDLG.ProgressBar1.Value = i
                 ' Empty lines produce no row and add nothing to an open quoted field.
-                If cELLSTR(i) <> "" Then
+                If LineSTR(i) <> "" Then
                     '区切り文字の判定
                     ' A line with neither a tab nor a comma, such as a single field, keeps the
                     ' delimiter found so far.
                     If LoadOptionFLG = False Then
-                        If InStr(cELLSTR(i), vbTab) Then
+                        If InStr(LineSTR(i), vbTab) Then
                             DLMT = vbTab
-                        ElseIf InStr(cELLSTR(i), ",") Then
+                        ElseIf InStr(LineSTR(i), ",") Then
                             DLMT = ","
                         End If
                     End If
 
-                    Cell = Split(cELLSTR(i), DLMT)
+                    Cell = Split(LineSTR(i), DLMT)
                     For j = 0 To Cell.Count - 1
                         ' A field that starts with a double or single quote but does not end with
                         ' that same character opens a multi-part field. Later pieces are appended
@@ -531,20 +531,20 @@ Public Class MainForm
 
         ' This trailing fill column is added even for an empty file. Painting, paste, search, sort
         ' and save all rely on it being the last column and exclude it.
-        Dim Col_It As New DataGridViewTextBoxColumn
-        Col_It.Name = "EndDummyCol"
-        Col_It.HeaderText = ""
+        Dim EndDummyCol As New DataGridViewTextBoxColumn
+        EndDummyCol.Name = "EndDummyCol"
+        EndDummyCol.HeaderText = ""
 
-        Col_It.MinimumWidth = 64
-        Col_It.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        EndDummyCol.MinimumWidth = 64
+        EndDummyCol.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
-        Col_It.SortMode = DataGridViewColumnSortMode.NotSortable
-        Col_It.DefaultCellStyle.BackColor = Color.Gray
-        Col_It.HeaderCell.Style.BackColor = Color.Gray
-        Col_It.HeaderCell.Style.SelectionForeColor = Color.Gray
-        Col_It.HeaderCell.Style.SelectionBackColor = Color.Gray
-        Col_It.ReadOnly = True
-        DataGridView1.Columns.Add(Col_It)
+        EndDummyCol.SortMode = DataGridViewColumnSortMode.NotSortable
+        EndDummyCol.DefaultCellStyle.BackColor = Color.Gray
+        EndDummyCol.HeaderCell.Style.BackColor = Color.Gray
+        EndDummyCol.HeaderCell.Style.SelectionForeColor = Color.Gray
+        EndDummyCol.HeaderCell.Style.SelectionBackColor = Color.Gray
+        EndDummyCol.ReadOnly = True
+        DataGridView1.Columns.Add(EndDummyCol)
 
         DataGridView1.Visible = True
         ProgressDLG.CloseRTN()
@@ -610,12 +610,12 @@ Public Class MainForm
     ''' included, is wrapped in double quotes. Values are written as stored.
     ''' </summary>
     Private Sub SaveCSV(wFilePath As String)
-        Dim PREPHASE_COMMA As String
-        Dim Phase1 As String
-        Dim Phase2 As String
-        PREPHASE_COMMA = ""
-        Phase1 = """"
-        If DBCT = False Then Phase1 = ""
+        Dim wLine As String
+        Dim wQuote As String
+        Dim wField As String
+        wLine = ""
+        wQuote = """"
+        If DBCT = False Then wQuote = ""
         Call Filter_OFF()
 
         lbl_EncType.Text = EncType.EncodingName
@@ -643,43 +643,43 @@ Public Class MainForm
         Using SW As New StreamWriter(wFilePath, False, EncType)
             SW.NewLine = CRLF_CODE
             If MidashiFLG = True Then
-                PREPHASE_COMMA = Phase1 & DataGridView1.Columns(0).HeaderText & Phase1
+                wLine = wQuote & DataGridView1.Columns(0).HeaderText & wQuote
                 ' Stops before EndDummyCol.
                 For ck As Integer = 1 To DataGridView1.Columns.Count - 2
-                    PREPHASE_COMMA = PREPHASE_COMMA & DLMT & Phase1 & DataGridView1.Columns(ck).HeaderText & Phase1
+                    wLine = wLine & DLMT & wQuote & DataGridView1.Columns(ck).HeaderText & wQuote
                     lbl_Msg.Text = "ヘッダ解析中 " & ck.ToString & "列目"
                     StatusStrip1.Refresh()
                 Next
-                SW.WriteLine(PREPHASE_COMMA)
+                SW.WriteLine(wLine)
             End If
 
             For ck_Row As Integer = 0 To DataGridView1.Rows.Count - 2
                 ProgressDLG.ProgressBar1.Value = ck_Row
 
                 If DataGridView1.Rows(ck_Row).Cells(0).Value Is Nothing Then
-                    Phase2 = ""
+                    wField = ""
                 Else
-                    Phase2 = DataGridView1.Rows(ck_Row).Cells(0).Value
+                    wField = DataGridView1.Rows(ck_Row).Cells(0).Value
                 End If
 
-                PREPHASE_COMMA = Phase1 & Phase2 & Phase1
+                wLine = wQuote & wField & wQuote
                 '可変長レコードタイプで無ければ、実際の列数を入れる
                 If vLenFLG = False Then DataGridView1.Rows(ck_Row).Tag = DataGridView1.ColumnCount - 2
 
                 For ck_cel = 1 To DataGridView1.Rows(ck_Row).Tag
                     If DataGridView1.Rows(ck_Row).Cells.Item(ck_cel).Value Is Nothing Then
-                        Phase2 = ""
+                        wField = ""
                     Else
-                        Phase2 = DataGridView1.Rows(ck_Row).Cells.Item(ck_cel).Value
+                        wField = DataGridView1.Rows(ck_Row).Cells.Item(ck_cel).Value
                     End If
-                    PREPHASE_COMMA = PREPHASE_COMMA & DLMT & Phase1 & Phase2 & Phase1
+                    wLine = wLine & DLMT & wQuote & wField & wQuote
                 Next
 
                 lbl_Msg.Text = "データ更新中 " & (ck_Row + 1).ToString & "行目" & "/" & (DataGridView1.RowCount - 2).ToString & "行"
                 StatusStrip1.Refresh()
 
 
-                SW.WriteLine(PREPHASE_COMMA)
+                SW.WriteLine(wLine)
             Next
             SW.Close()
         End Using
@@ -853,12 +853,12 @@ Public Class MainForm
     ''' then split back into the grid. Array.Sort compares the strings with the current culture.
     ''' </summary>
     Private Sub CsvSort(keyColumn As String)
-        Dim orderbyInfo As String = "[SORTDLMT]"
+        Dim SortDLMT As String = "[SORTDLMT]"
         Dim keyColumnArray As String() = Split(keyColumn, ",")
-        Dim maxLine() As String = New String(keyColumnArray.Count - 1) {} 'キーとなる列の値の最大長を格納、（配列）
+        Dim maxLen() As String = New String(keyColumnArray.Count - 1) {} 'キーとなる列の値の最大長を格納、（配列）
         Dim Key_DESC() As Boolean = New Boolean(keyColumnArray.Count - 1) {} '降順指定を示すキーとなる列の数だけのフラグ、（配列）
         ' One string per data row; the new row at the bottom is excluded.
-        Dim Phase1() As String = New String(DataGridView1.RowCount - 2) {} 'DataGridViewの全データ文字を一つにしてここに移す
+        Dim wRowText() As String = New String(DataGridView1.RowCount - 2) {} 'DataGridViewの全データ文字を一つにしてここに移す
 
         lbl_Msg.Text = "ソート中"
         StatusStrip1.Refresh()
@@ -875,7 +875,7 @@ Public Class MainForm
 
             'ダミー列を除く全列の値を区切り文字で連結する
             For ck_Col = 1 To DataGridView1.ColumnCount - 1
-                Phase1(ck_Row) = Phase1(ck_Row) & orderbyInfo & DataGridView1.Rows(ck_Row).Cells(ck_Col - 1).Value
+                wRowText(ck_Row) = wRowText(ck_Row) & SortDLMT & DataGridView1.Rows(ck_Row).Cells(ck_Col - 1).Value
             Next
         Next
 
@@ -886,8 +886,8 @@ Public Class MainForm
 
             'キー決定用の列の数
             For ck_Col = keyColumnArray.Count - 1 To 0 Step -1
-                If maxLine(ck_Col) < Len(DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value) Then
-                    maxLine(ck_Col) = Len(DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value)
+                If maxLen(ck_Col) < Len(DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value) Then
+                    maxLen(ck_Col) = Len(DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value)
                 End If
             Next
         Next
@@ -902,21 +902,21 @@ Public Class MainForm
                 ' 数値判定
                 If Not IsNumeric(DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value) Then
                     '文字列であればスペースを追加
-                    Phase1(ck_Row) = Strings.Left(DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value & Space(CInt(maxLine(ck_Col))), CInt(maxLine(ck_Col))) & Phase1(ck_Row)
+                    wRowText(ck_Row) = Strings.Left(DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value & Space(CInt(maxLen(ck_Col))), CInt(maxLen(ck_Col))) & wRowText(ck_Row)
                 Else
                     '数値であればスペース右詰
-                    Phase1(ck_Row) = Strings.Right(Space(CInt(maxLine(ck_Col))) & DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value, CInt(maxLine(ck_Col))) & Phase1(ck_Row)
+                    wRowText(ck_Row) = Strings.Right(Space(CInt(maxLen(ck_Col))) & DataGridView1.Rows(ck_Row).Cells(CInt(keyColumnArray(ck_Col))).Value, CInt(maxLen(ck_Col))) & wRowText(ck_Row)
                 End If
 
             Next
         Next
 
         'ソート実行
-        Array.Sort(Phase1)
+        Array.Sort(wRowText)
 
         'ソート降順
         If Chk_Sort_DESC.Checked = True Then
-            Array.Reverse(Phase1)
+            Array.Reverse(wRowText)
         End If
 
         '三順目処理：列の分離
@@ -927,7 +927,7 @@ Public Class MainForm
             'ダミー列を除く全列に戻す
             For ck_Col = 0 To DataGridView1.ColumnCount - 2
                 ' Element 0 of the split is the key prefix, so column n is element n + 1.
-                DataGridView1.Rows(ck_Row).Cells(ck_Col).Value = Split(Phase1(ck_Row), orderbyInfo)(ck_Col + 1)
+                DataGridView1.Rows(ck_Row).Cells(ck_Col).Value = Split(wRowText(ck_Row), SortDLMT)(ck_Col + 1)
             Next
         Next
 
@@ -971,28 +971,28 @@ Public Class MainForm
             Return
         End If
         actRow = DataGridView1.CurrentCell.RowIndex
-        Dim brw As String
-        brw = Clipboard.GetText()
+        Dim ClipText As String
+        ClipText = Clipboard.GetText()
 
         '列が選択された場合、先頭行（見出し）を読み飛ばす
         If SelRow = -1 Then
             SelLine = True
         End If
 
-        If Not String.IsNullOrEmpty(brw) Then
+        If Not String.IsNullOrEmpty(ClipText) Then
             Dim cVal As String
             Dim ck1 As Integer
 
             ' Windowsの改行コードをLFに置換する。
-            brw = brw.Replace(vbCrLf, vbLf)
+            ClipText = ClipText.Replace(vbCrLf, vbLf)
             ' Macの改行コードをLFに置換する。
-            brw = brw.Replace(vbCr, vbLf)
+            ClipText = ClipText.Replace(vbCr, vbLf)
             ' 改行コードで分割する。
-            Dim lines As String() = brw.TrimEnd(vbLf).Split(vbLf)
+            Dim lines As String() = ClipText.TrimEnd(vbLf).Split(vbLf)
 
 
             Dim row As DataGridViewRow
-            Dim newString() As String
+            Dim LineFields() As String
             Dim newcolumn As Integer
 
             ' 1行ずつ処理する。
@@ -1005,11 +1005,11 @@ Public Class MainForm
                         DataGridView1.Rows.Add()
                     End If
 
-                    newString = cVal.Split(vbTab)
+                    LineFields = cVal.Split(vbTab)
                     row = DataGridView1.Rows(actRow)
                     newcolumn = SelCol
                     '入れるデータの配列から現在のセルの位置から右へ順番に配置していく
-                    For ck1 = 0 To newString.Count - 1
+                    For ck1 = 0 To LineFields.Count - 1
                         ' Stops before the last column so nothing is written into EndDummyCol.
                         If DataGridView1.Columns.Count - 1 <= newcolumn + ck1 Then Exit For
                         If newcolumn + ck1 >= 0 Then
@@ -1017,7 +1017,7 @@ Public Class MainForm
                             ' so the value is saved in variable-length mode.
                             If row.Tag < newcolumn + ck1 Then row.Tag = newcolumn + ck1
                             '行にあるセルにデータを設定
-                            row.Cells(newcolumn + ck1).Value = newString(ck1)
+                            row.Cells(newcolumn + ck1).Value = LineFields(ck1)
                         End If
                     Next
                     actRow = actRow + 1
