@@ -114,7 +114,6 @@ Public Class DbAccess
     End Sub
 
     Private Sub btn_Connection_Click(sender As Object, e As EventArgs) Handles btn_Connection.Click
-        Dim cnt2 As Integer
 
         If txt_Server.Text = "" Then Exit Sub
         If cmb_Provider.Text = "" Then Exit Sub
@@ -358,11 +357,6 @@ END_RTN:
     End Sub
 
     Private Sub btn_SaveCon_Click(sender As Object, e As EventArgs) Handles btn_SaveCon.Click
-
-        Dim FILE_ENC As String
-
-
-        FILE_ENC = ""
 
         SaveFileDialog1.Filter = "接続設定ファイル(*.con)|*.con"
         SaveFileDialog1.DefaultExt = "con"

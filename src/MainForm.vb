@@ -694,13 +694,7 @@ Public Class MainForm
     ''' </summary>
     Private Sub btn_Paint_Click(sender As System.Object, e As System.EventArgs) Handles btn_Paint.Click
         Dim MyStyle As New DataGridViewCellStyle
-        Dim MyColor As Color = Color.FromArgb(0, 0, 0, 0)
-        Dim MyYellowGreen As Color
-        Dim MyLightPink As Color
 
-        MyColor = Color.Yellow
-        MyYellowGreen = Color.YellowGreen
-        MyLightPink = Color.LightPink
         MyStyle.BackColor = Color.Yellow
 
         If DataGridView1.RowCount < 1 Then
@@ -747,9 +741,7 @@ Public Class MainForm
         Dim ck1 As Integer
         Dim ck2 As Integer
         Dim ck3 As Integer
-        Dim MyColor As Color = Color.FromArgb(0, 0, 0, 0)
 
-        MyColor = Color.Empty
         If DataGridView1.RowCount < 1 Then
             Exit Sub
         End If
@@ -856,7 +848,6 @@ Public Class MainForm
         Dim SortDLMT As String = "[SORTDLMT]"
         Dim keyColumnArray As String() = Split(keyColumn, ",")
         Dim maxLen() As String = New String(keyColumnArray.Count - 1) {} 'キーとなる列の値の最大長を格納、（配列）
-        Dim Key_DESC() As Boolean = New Boolean(keyColumnArray.Count - 1) {} '降順指定を示すキーとなる列の数だけのフラグ、（配列）
         ' One string per data row; the new row at the bottom is excluded.
         Dim wRowText() As String = New String(DataGridView1.RowCount - 2) {} 'DataGridViewの全データ文字を一つにしてここに移す
 
@@ -963,7 +954,7 @@ Public Class MainForm
     ''' Pastes tab-separated clipboard text starting at the current row and SelCol. CRLF and CR are
     ''' first turned into LF, and trailing empty lines are dropped.
     ''' </summary>
-    Private Overloads Sub paste()
+    Private Sub paste()
         ' クリップボードにデータがある場合
         Dim actRow As Integer = 0
         Dim SelLine As Boolean = False
@@ -1204,8 +1195,7 @@ Public Class MainForm
     Private Sub 挿入ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 挿入ToolStripMenuItem.Click
         Try
             If SelRow = -1 Then
-                Dim NewCol As New DataGridViewColumn
-                NewCol = New DataGridViewTextBoxColumn()
+                Dim NewCol As New DataGridViewTextBoxColumn
                 NewCol.SortMode = DataGridViewColumnSortMode.NotSortable
                 ' Uses the same counter as columns added at load time, so generated names do not
                 ' repeat within one load.
@@ -1272,7 +1262,7 @@ Public Class MainForm
     ''' selected only that column. The match becomes SelCol/SelRow, so the next search continues
     ''' after it.
     ''' </summary>
-    Overloads Private Sub FindString(ByVal wFindSTR As String)
+    Private Sub FindString(ByVal wFindSTR As String)
         Dim ck1 As Integer
         Dim ck2 As Integer
         Dim FoundFLG As Boolean = False

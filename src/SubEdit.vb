@@ -253,8 +253,7 @@ Public Class SubEdit
 
                                 If wMaxGetCol > 0 Then
                                     For iW As Integer = 1 To wMaxGetCol
-                                        Dim wNewColumn As New DataGridViewColumn
-                                        wNewColumn = New DataGridViewTextBoxColumn()
+                                        Dim wNewColumn As New DataGridViewTextBoxColumn
                                         wNewColumn.SortMode = DataGridViewColumnSortMode.NotSortable
                                         wNewColumn.Name = "NewCol" & MainForm.NewColNumber.ToString
                                         MainForm.NewColNumber += 1
