@@ -130,9 +130,12 @@ Public Class MainForm
     ''' <summary>
     ''' Mono's CancelEdit (Escape) throws the edit box away with the keyboard focus in it, where .NET
     ''' gives the focus back to the grid; without this no key reached the grid afterwards.
+    ''' Mono's combo lists keep the item height of a Latin line and draw nothing of a line that does
+    ''' not fit, so a filter list is made to fit a line of kana, as ZoomGrid makes the rows.
     ''' </summary>
     Private Sub DataGridView1_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
         AddHandler e.Control.HandleDestroyed, Sub() If Not ContainsFocus Then DataGridView1.Focus()
+        If TypeOf e.Control Is ComboBox Then CType(e.Control, ComboBox).ItemHeight = TextRenderer.MeasureText("あA", e.Control.Font).Height
     End Sub
 
     Private Sub DataGridView1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.SelectionChanged

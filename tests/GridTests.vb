@@ -259,6 +259,12 @@ Public Class GridTests
                                    F.btn_Filter.PerformClick()
                                    Dim Box = CType(F.DataGridView1.Rows(0).Cells(1), DataGridViewComboBoxCell)
                                    Assert.Equal({"", "b", "a", "c"}, Box.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+                                   ' Mono draws nothing of a list line that does not fit: each holds a line of kana.
+                                   F.DataGridView1.CurrentCell = Box
+                                   F.DataGridView1.BeginEdit(False)
+                                   Dim List = CType(F.DataGridView1.EditingControl, ComboBox)
+                                   Assert.True(List.ItemHeight >= TextRenderer.MeasureText("りんご", List.Font).Height)
+                                   F.DataGridView1.EndEdit()
                                    Box.Value = "a"
                                    Raise(F, "DataGridView1_CellEndEdit", New DataGridViewCellEventArgs(1, 0))
                                    Assert.Equal({False, True, False}, {F.DataGridView1.Rows(1).Visible, F.DataGridView1.Rows(2).Visible, F.DataGridView1.Rows(3).Visible})
