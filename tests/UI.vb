@@ -48,12 +48,13 @@ Public Module UI
         Messages.Clear() : Shown.Clear() : Answers.Clear() : Dialogs.Clear() : Handled.Clear()
         Dim Failure As Exception = Nothing
         Dim T As New Threading.Thread(Sub()
-                                          ' A window handle gives this thread its message queue, so that timers tick.
-                                          Dim Queue As IntPtr = New Control().Handle
                                           Dim Answerer As New Timer With {.Interval = 50}
                                           AddHandler Answerer.Tick, AddressOf Answer
-                                          Answerer.Start()
                                           Try
+                                              ' A window handle gives this thread its message queue, so that timers
+                                              ' tick; without an X server this fails, and the test with it.
+                                              Dim Queue As IntPtr = New Control().Handle
+                                              Answerer.Start()
                                               Body()
                                           Catch ex As Exception
                                               Failure = ex
